@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True, MaxParallelThreads:=1)>
 
 ''' <summary>

@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 Public Class DorravelTests
     Inherits DialogJobs
 

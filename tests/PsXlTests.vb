@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 Public Class PsXlTests
     Inherits DataBitDialogJobs
 
