@@ -74,18 +74,15 @@ Public Class DialogKonf
         End If
 
         'communcation
-        Dim stg_kommunikation As String = My.Settings.stg_kommunikation
-        If stg_kommunikation = "diskontinuierlich" Then
+        If My.Settings.stg_kommunikation = "diskontinuierlich" Then
             RadioButton8.Checked = True
         Else
             RadioButton9.Checked = True
         End If
 
         'parity and datenbit
-        Dim stg_DatenBit As Integer = My.Settings.stg_DatenBit
-        If stg_DatenBit = 7 Then
-            Dim stg_parität As String = My.Settings.stg_parität
-            If stg_parität = "odd" Then
+        If My.Settings.stg_DatenBit = 7 Then
+            If My.Settings.stg_parität = "odd" Then
                 RadioButton4.Checked = True
             Else
                 RadioButton5.Checked = True
